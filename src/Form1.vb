@@ -1,0 +1,30 @@
+Imports System.Security.Cryptography
+Imports System.Management
+Public Class Form1
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        Randomize(DateAndTime.Timer)
+        Dim secureString As String
+        secureString = Now & "~" & My.Computer.Name & "~" & "ASP.NET AJAX~" & getMACaddress() & "~" & Rnd()
+        TextBox1.Text = Encrypt(secureString, "ENCRYPTION_KEY_PLACEHOLDER")
+
+    End Sub
+
+    Function getMACaddress() As String
+        Dim strData As String = ""
+        Try
+            Dim mc As ManagementClass = New ManagementClass("Win32_NetworkAdapterConfiguration")
+            Dim objMOC As ManagementObjectCollection = mc.GetInstances
+            Dim objMO As ManagementObject
+
+            For Each objMO In objMOC
+                If objMO("IPEnabled") = True Then
+                    strData += objMO("MacAddress").ToString + ";"
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+        Return strData
+    End Function
+End Class
