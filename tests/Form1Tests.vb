@@ -1,0 +1,25 @@
+Imports Xunit
+
+Public Class Form1Tests
+
+    <Fact>
+    Public Sub ButtonFillsBoxWithCodeOfFiveParts()
+        Using form As New Form1()
+            form.Show()
+            form.Button1.PerformClick()
+            Dim code As String = form.TextBox1.Text
+            Dim parts() As String = Decrypt(code, "ENCRYPTION_KEY_PLACEHOLDER").Split("~"c)
+
+            Assert.Equal(5, parts.Length)
+            Assert.InRange((Now - Date.Parse(parts(0))).TotalSeconds, 0, 60)
+            Assert.Equal(My.Computer.Name, parts(1))
+            Assert.Equal("ASP.NET AJAX", parts(2))
+            Assert.InRange(Double.Parse(parts(4)), 0, 1)
+
+            ' Randomize(Timer) seeds from a Single, a few milliseconds apart at most
+            Threading.Thread.Sleep(50)
+            form.Button1.PerformClick()
+            Assert.NotEqual(code, form.TextBox1.Text)
+        End Using
+    End Sub
+End Class
