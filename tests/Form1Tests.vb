@@ -25,7 +25,7 @@ Public Class Form1Tests
             Assert.Equal(upMacs.Sum(Function(mac) mac.Length), parts(3).Length)
             Assert.InRange(Double.Parse(parts(4)), 0, 1)
 
-            ' Randomize(Timer) seeds from a Single, a few milliseconds apart at most
+            ' Randomize(Timer) seeds from a Single, which moves in steps of some milliseconds: a reader's second click comes later
             Threading.Thread.Sleep(50)
             form.Button1.PerformClick()
             Assert.NotEqual(code, form.TextBox1.Text)
