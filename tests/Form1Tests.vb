@@ -15,9 +15,9 @@ Public Class Form1Tests
             Assert.Equal(My.Computer.Name, parts(1))
             Assert.Equal("ASP.NET AJAX", parts(2))
             ' the MAC part: this machine's up adapters, as `ip link` shows them, each followed by ";"
-            Dim upMacs = From adapter In IO.Directory.GetDirectories("/sys/class/net")
-                         Where IO.File.ReadAllText(adapter & "/operstate").Trim() = "up"
-                         Select IO.File.ReadAllText(adapter & "/address").Trim().ToUpper() & ";"
+            Dim upMacs = (From adapter In IO.Directory.GetDirectories("/sys/class/net")
+                          Where IO.File.ReadAllText(adapter & "/operstate").Trim() = "up"
+                          Select IO.File.ReadAllText(adapter & "/address").Trim().ToUpper() & ";").ToList()
             Assert.NotEmpty(upMacs)
             For Each mac As String In upMacs
                 Assert.Contains(mac, parts(3))
