@@ -14,15 +14,16 @@ Public Class Form1
     Function getMACaddress() As String
         Dim strData As String = ""
         Try
-            Dim mc As ManagementClass = New ManagementClass("Win32_NetworkAdapterConfiguration")
-            Dim objMOC As ManagementObjectCollection = mc.GetInstances
-            Dim objMO As ManagementObject
+            Using mc As ManagementClass = New ManagementClass("Win32_NetworkAdapterConfiguration"), _
+               objMOC As ManagementObjectCollection = mc.GetInstances
+                Dim objMO As ManagementObject
 
-            For Each objMO In objMOC
-                If objMO("IPEnabled") = True Then
-                    strData += objMO("MacAddress").ToString + ";"
-                End If
-            Next
+                For Each objMO In objMOC
+                    If objMO("IPEnabled") = True Then
+                        strData += objMO("MacAddress").ToString + ";"
+                    End If
+                Next
+            End Using
         Catch ex As Exception
         End Try
         Return strData

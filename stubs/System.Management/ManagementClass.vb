@@ -5,6 +5,7 @@ Imports System.Net.NetworkInformation
 Namespace System.Management
 
     Public Class ManagementClass
+        Implements IDisposable
         Private ReadOnly path As String
 
         Public Sub New(ByVal path As String)
@@ -20,13 +21,21 @@ Namespace System.Management
             Next
             Return New ManagementObjectCollection(adapters)
         End Function
+
+        ' Nothing to release: no handle is held between calls.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectCollection
         Inherits ObjectModel.ReadOnlyCollection(Of ManagementObject)
+        Implements IDisposable
 
         Friend Sub New(ByVal instances As IList(Of ManagementObject))
             MyBase.New(instances)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
