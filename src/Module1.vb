@@ -12,14 +12,14 @@ Module Module1
         Try
             encryptKeyByte = System.Text.Encoding.UTF8.GetBytes(Right(encryptKey.PadRight(8), 8))
             ' transform string to Byte array
-            Dim desCsp As DESCryptoServiceProvider = New DESCryptoServiceProvider
             Dim inputByteArray() As Byte = System.Text.Encoding.UTF8.GetBytes(inputString)
             Dim resultMS As MemoryStream = New MemoryStream
-            Dim cs As CryptoStream = New CryptoStream(resultMS, _
-               desCsp.CreateEncryptor(encryptKeyByte, iv), _
-               CryptoStreamMode.Write)
-            cs.Write(inputByteArray, 0, inputByteArray.Length)
-            cs.FlushFinalBlock()
+            Using desCsp As DESCryptoServiceProvider = New DESCryptoServiceProvider, _
+               encryptor As ICryptoTransform = desCsp.CreateEncryptor(encryptKeyByte, iv), _
+               cs As CryptoStream = New CryptoStream(resultMS, encryptor, CryptoStreamMode.Write)
+                cs.Write(inputByteArray, 0, inputByteArray.Length)
+                cs.FlushFinalBlock()
+            End Using
 
             returnString = Convert.ToBase64String(resultMS.ToArray())
         Catch ex As Exception
