@@ -5,9 +5,9 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Randomize(DateAndTime.Timer)
-        Dim secureString As String
-        secureString = Now & "~" & My.Computer.Name & "~" & "ASP.NET AJAX~" & getMACaddress() & "~" & Rnd()
-        TextBox1.Text = Encrypt(secureString, "ENCRYPTION_KEY_PLACEHOLDER")
+        Dim plainText As String
+        plainText = Now & "~" & My.Computer.Name & "~" & "ASP.NET AJAX~" & getMACaddress() & "~" & Rnd()
+        TextBox1.Text = Encrypt(plainText, "ENCRYPTION_KEY_PLACEHOLDER")
 
     End Sub
 
