@@ -46,8 +46,7 @@ Module Module1
                 CryptoStreamMode.Write)
             cs.Write(ByteInput, 0, ByteInput.Length)
             cs.FlushFinalBlock()
-            Dim utfEncode As New System.Text.UTF8Encoding
-            returnString = utfEncode.GetString(ms.ToArray())
+            returnString = System.Text.Encoding.UTF8.GetString(ms.ToArray())
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
